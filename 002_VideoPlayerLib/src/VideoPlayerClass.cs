@@ -144,6 +144,21 @@ namespace VideoPlayerLib
 		[MethodImpl(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)] 
 		[DispId(-552)] 
 		public virtual extern void AboutBox();
+		[DispId(1)] 
+		public virtual extern bool XAspectRatio { get; set; } 
+		[DispId(2)] 
+		public virtual extern bool XLoop { get; set; } 
+		[DispId(3)] 
+		public virtual extern bool XMute { get; set; } 
+		[DispId(4)] 
+		public virtual extern int XEffectSpeed { get; set; } 
+		public virtual extern event _DVideoPlayerEvents_ClickEventHandler Click; 
+		public virtual extern event _DVideoPlayerEvents_DblClickEventHandler DblClick; 
+		public virtual extern event _DVideoPlayerEvents_MouseDownEventHandler MouseDown; 
+		public virtual extern event _DVideoPlayerEvents_MouseMoveEventHandler MouseMove; 
+		public virtual extern event _DVideoPlayerEvents_MouseUpEventHandler MouseUp; 
+		public virtual extern event _DVideoPlayerEvents_OnPlayingEventHandler OnPlaying; 
+		public virtual extern event _DVideoPlayerEvents_OnFinishEventHandler OnFinish; 
 
 	}
 }

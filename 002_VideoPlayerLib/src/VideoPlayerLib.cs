@@ -9,6 +9,20 @@ namespace VideoPlayerLib
     [System.Runtime.InteropServices.ComImport, System.Runtime.InteropServices.Guid("2FDB6D98-0EAD-4DFA-9F59-E72D4CF40445"), System.Runtime.InteropServices.InterfaceType((short)2), System.Runtime.InteropServices.TypeLibType((short)4112)]
     public interface _DVideoPlayer
     {
+        #region Properties
+        [System.Runtime.InteropServices.DispId(1)]
+        bool XAspectRatio { get; set; }
+
+        [System.Runtime.InteropServices.DispId(2)]
+        bool XLoop { get; set; }
+
+        [System.Runtime.InteropServices.DispId(3)]
+        bool XMute { get; set; }
+
+        [System.Runtime.InteropServices.DispId(4)]
+        int XEffectSpeed { get; set; }
+        #endregion
+
         #region Methods
         /// <summary>
         /// The BStr return is marshalled into a managed string, and the interop layer frees the
@@ -298,5 +312,29 @@ namespace VideoPlayerLib
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall | System.Runtime.CompilerServices.MethodImplOptions.PreserveSig)]
         void OnFinish();
         #endregion
+    }
+
+    /// <summary>
+    /// The coclass interface: it joins the control's dispinterface and its events under the Guid
+    /// of _DVideoPlayer, so "new VideoPlayer()" creates VideoPlayerClass.
+    /// </summary>
+    [System.Runtime.InteropServices.ComImport, System.Runtime.InteropServices.Guid("2FDB6D98-0EAD-4DFA-9F59-E72D4CF40445"), System.Runtime.InteropServices.CoClass(typeof(VideoPlayerClass))]
+    public interface VideoPlayer : _DVideoPlayer, _DVideoPlayerEvents_Event
+    {
+    }
+
+    /// <summary>
+    /// The .NET events of _DVideoPlayerEvents, one per delegate above.
+    /// </summary>
+    [System.Runtime.InteropServices.ComVisible(false)]
+    public interface _DVideoPlayerEvents_Event
+    {
+        event _DVideoPlayerEvents_ClickEventHandler Click;
+        event _DVideoPlayerEvents_DblClickEventHandler DblClick;
+        event _DVideoPlayerEvents_MouseDownEventHandler MouseDown;
+        event _DVideoPlayerEvents_MouseMoveEventHandler MouseMove;
+        event _DVideoPlayerEvents_MouseUpEventHandler MouseUp;
+        event _DVideoPlayerEvents_OnPlayingEventHandler OnPlaying;
+        event _DVideoPlayerEvents_OnFinishEventHandler OnFinish;
     }
 }
