@@ -176,7 +176,8 @@ namespace VideoPlayerStub
         public void GetCurrentImage(string FilePath)
         {
             if (width == 0 || height == 0) return;
-            using (Bitmap frame = new Bitmap(width, height))
+            // 24-bit, as a video frame has no alpha; libgdiplus also flips 32-bit bitmaps on one axis wrongly.
+            using (Bitmap frame = new Bitmap(width, height, PixelFormat.Format24bppRgb))
             {
                 using (Graphics g = Graphics.FromImage(frame))
                 {
