@@ -100,7 +100,7 @@ Public Class Form1Tests
         End Using
     End Function
 
-    ' The points of the frame drawn in the given colour: red, green or blue strongest by far.
+    ' The points of the frame where the chosen channel is bright and well above the other two.
     Private Shared Function Points(frame As Bitmap, colour As Func(Of Color, Integer)) As List(Of Point)
         Dim found As New List(Of Point)
         For y = 0 To frame.Height - 1
