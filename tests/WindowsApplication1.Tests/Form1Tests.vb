@@ -289,14 +289,21 @@ Public Class Form1Tests
         Dim arialBlack = Capture()
         Find(Of ComboBox)("cboFontName").SelectedItem = "Courier New"
         Click("cmdPLAY")
-        Using courier = Capture()
-            Assert.NotEqual(Points(arialBlack, Blue), Points(courier, Blue))
-        End Using
+        Dim courier = Capture()
+        Assert.NotEqual(Points(arialBlack, Blue), Points(courier, Blue))
+        ' The same font stands more than half as tall again at 30 as at 12, whichever font the name maps to.
         Find(Of ComboBox)("cboFontSize").SelectedItem = "30"
         Click("cmdPLAY")
         Using large = Capture()
-            Assert.True(Points(large, Blue).Max(Function(p) p.Y) > Points(arialBlack, Blue).Max(Function(p) p.Y) + 10)
+            Assert.True(Height(large) > Height(courier) * 3 / 2)
         End Using
         arialBlack.Dispose()
+        courier.Dispose()
     End Sub
+
+    ' The rows from the text's top to its foot.
+    Private Shared Function Height(frame As Bitmap) As Integer
+        Dim text = Points(frame, Blue)
+        Return text.Max(Function(p) p.Y) - text.Min(Function(p) p.Y)
+    End Function
 End Class
