@@ -1,6 +1,6 @@
 // A stand-in for the VideoPlayer ActiveX control, which is a video renderer outside this project
 // and cannot be had here. It renders no video: it keeps the player's state (file information,
-// position, rate, loop, volume, text and effects), advances the position while playing, raises
+// position, rate, loop, volume, text, flip and mirror), advances the position while playing, raises
 // the control's events on its advised sinks, and writes a black frame with the text when asked
 // for the current image.
 using System;
@@ -41,8 +41,6 @@ namespace VideoPlayerStub
         private int fontColor;
         private bool flip;
         private bool mirror;
-        private bool slide;
-        private bool strobe;
 
         public VideoPlayerCtrl()
         {
@@ -170,8 +168,9 @@ namespace VideoPlayerStub
         public void SetFontColor(int FontColor) { fontColor = FontColor; }
         public void FlipEffect() { flip = !flip; }
         public void MirrorEffect() { mirror = !mirror; }
-        public void SlideEffect() { slide = !slide; }
-        public void StrobeEffect() { strobe = !strobe; }
+        // The stand-in draws no slide or strobe effect; only flip and mirror change the captured frame.
+        public void SlideEffect() { }
+        public void StrobeEffect() { }
 
         public void GetCurrentImage(string FilePath)
         {
