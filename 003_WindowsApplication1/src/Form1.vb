@@ -104,8 +104,13 @@ Public Class Form1
 
     Private Sub cmdCapture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCapture.Click
         ' The capture uses a fixed path, so each capture overwrites the last.
-        VideoPlayer1.GetCurrentImage("c:\x360image.bmp")
-        MsgBox("Image save as c:\x360image.bmp")
+        Try
+            VideoPlayer1.GetCurrentImage("c:\x360image.bmp")
+            MsgBox("Image save as c:\x360image.bmp")
+        Catch ex As System.Runtime.InteropServices.COMException
+            ' A failed capture writes no file, so the box shows the control's error instead.
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub cboPlayRate_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboPlayRate.SelectedIndexChanged

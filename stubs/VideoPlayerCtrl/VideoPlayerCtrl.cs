@@ -174,7 +174,8 @@ namespace VideoPlayerStub
 
         public void GetCurrentImage(string FilePath)
         {
-            if (width == 0 || height == 0) return;
+            // With no video there is no frame: the call fails, as a control reports a failure to COM.
+            if (width == 0 || height == 0) throw new COMException("No video is loaded, so there is no frame to capture.");
             // 24-bit, as a video frame has no alpha; libgdiplus also flips 32-bit bitmaps on one axis wrongly.
             using (Bitmap frame = new Bitmap(width, height, PixelFormat.Format24bppRgb))
             {

@@ -87,14 +87,19 @@ Public Class Form1Tests
         Return Double.Parse(Find(Of TextBox)("txtCurPos2").Text)
     End Function
 
-    Private Function Capture() As Bitmap
-        Dim shown = False
+    ' Clicks Capture Image and returns the text of the box it opens, which Mono draws instead of putting in a control.
+    Private Function CaptureMessage() As String
+        Dim message As String = Nothing
         ClickAndAnswer("cmdCapture",
             Sub(box)
-                shown = True
+                message = CStr(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
                 box.Close()
             End Sub)
-        Assert.True(shown)
+        Return message
+    End Function
+
+    Private Function Capture() As Bitmap
+        Assert.Equal("Image save as " & CapturePath, CaptureMessage())
         Using file As New Bitmap(CapturePath)
             Return New Bitmap(file)
         End Using
@@ -238,6 +243,12 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub CaptureWritesTheFrameWithTheTextInBlueAtLeftTop()
+        ' With no video loaded there is no frame: the box tells of the failure, not of a saved file.
+        Dim message = CaptureMessage()
+        Assert.NotNull(message)
+        Assert.NotEqual("Image save as " & CapturePath, message)
+        Assert.False(File.Exists(CapturePath))
+
         OpenClip()
         Find(Of TextBox)("txtTextLeft").Text = "20"
         Find(Of TextBox)("txtTextTop").Text = "16"
