@@ -10,6 +10,7 @@ Public Class Form1Tests
     Implements IDisposable
 
     Private Const CapturePath As String = "c:\x360image.bmp"
+    Private Const SavedMessage As String = "Image save as " & CapturePath
     Private ReadOnly clip As String = Path.GetFullPath("clip.mp4")
     Private ReadOnly form As New Form1()
 
@@ -99,7 +100,7 @@ Public Class Form1Tests
     End Function
 
     Private Function Capture() As Bitmap
-        Assert.Equal("Image save as " & CapturePath, CaptureMessage())
+        Assert.Equal(SavedMessage, CaptureMessage())
         Using file As New Bitmap(CapturePath)
             Return New Bitmap(file)
         End Using
@@ -246,7 +247,7 @@ Public Class Form1Tests
         ' With no video loaded there is no frame: the box tells of the failure, not of a saved file.
         Dim message = CaptureMessage()
         Assert.NotNull(message)
-        Assert.NotEqual("Image save as " & CapturePath, message)
+        Assert.NotEqual(SavedMessage, message)
         Assert.False(File.Exists(CapturePath))
 
         OpenClip()
