@@ -1,12 +1,11 @@
 namespace VideoPlayerLib
 {
     /// <summary>
-    /// InterfaceType 2 makes this a pure dispatch interface, so every call goes through
+    /// InterfaceIsIDispatch makes this a pure dispatch interface, so every call goes through
     /// IDispatch::Invoke by DispId. Member names and their order here do not matter to the control,
-    /// but each DispId must match the control's type library exactly. TypeLibType 4112 marks the
-    /// interface hidden and dispatchable.
+    /// but each DispId must match the control's type library exactly.
     /// </summary>
-    [System.Runtime.InteropServices.ComImport, System.Runtime.InteropServices.Guid("2FDB6D98-0EAD-4DFA-9F59-E72D4CF40445"), System.Runtime.InteropServices.InterfaceType((short)2), System.Runtime.InteropServices.TypeLibType((short)4112)]
+    [System.Runtime.InteropServices.ComImport, System.Runtime.InteropServices.Guid("2FDB6D98-0EAD-4DFA-9F59-E72D4CF40445"), System.Runtime.InteropServices.InterfaceType(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FHidden | System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
     public interface _DVideoPlayer
     {
         #region Properties
@@ -265,10 +264,10 @@ namespace VideoPlayerLib
 
     /// <summary>
     /// This is the control's outgoing event dispinterface. A sink implementing it receives calls by
-    /// DispId, so changing any DispId below silently stops that event from arriving. TypeLibType
-    /// 4096 marks it dispatchable but not hidden.
+    /// DispId, so changing any DispId below silently stops that event from arriving. It is
+    /// dispatchable but not hidden.
     /// </summary>
-    [System.Runtime.InteropServices.ComImport, System.Runtime.InteropServices.Guid("1F2A3148-3211-48EF-BCCA-5DB8D182EE5E"), System.Runtime.InteropServices.TypeLibType((short)4096), System.Runtime.InteropServices.InterfaceType((short)2)]
+    [System.Runtime.InteropServices.ComImport, System.Runtime.InteropServices.Guid("1F2A3148-3211-48EF-BCCA-5DB8D182EE5E"), System.Runtime.InteropServices.TypeLibType(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable), System.Runtime.InteropServices.InterfaceType(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
     public interface _DVideoPlayerEvents
     {
         #region Methods
