@@ -46,23 +46,23 @@ namespace VideoPlayerLib
 		/// The four values are passed through unchanged, in the same order as the event interface
 		/// declares them.
 		/// </summary>
-		public void MouseUp(short a, short b, int c, int d)			{
+		public void MouseUp(short Button, short Shift, int x, int y)			{
 
-			if (m_MouseUpDelegate != null)  m_MouseUpDelegate(a, b, c, d);
-
-			return; 
-		} 
-
-		public void MouseMove(short a, short b, int c, int d)			{
-
-			if (m_MouseMoveDelegate != null)  m_MouseMoveDelegate(a, b, c, d);
+			if (m_MouseUpDelegate != null)  m_MouseUpDelegate(Button, Shift, x, y);
 
 			return; 
 		} 
 
-		public void MouseDown(short a, short b, int c, int d)			{
+		public void MouseMove(short Button, short Shift, int x, int y)			{
 
-			if (m_MouseDownDelegate != null)  m_MouseDownDelegate(a, b, c, d);
+			if (m_MouseMoveDelegate != null)  m_MouseMoveDelegate(Button, Shift, x, y);
+
+			return; 
+		} 
+
+		public void MouseDown(short Button, short Shift, int x, int y)			{
+
+			if (m_MouseDownDelegate != null)  m_MouseDownDelegate(Button, Shift, x, y);
 
 			return; 
 		} 
