@@ -23,41 +23,34 @@ namespace AxVideoPlayerLib
         }
     
         public virtual void OnFinish() {
-            System.EventArgs e = new System.EventArgs();
             // The wrapper, not this sink, is passed as sender, so form handlers see the control
             // they subscribed to.
-            parent.RaiseOnOnFinish(parent, e);
+            parent.RaiseOnOnFinish(parent, new System.EventArgs());
         }
     
         public virtual void OnPlaying() {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnOnPlaying(parent, e);
+            parent.RaiseOnOnPlaying(parent, new System.EventArgs());
         }
     
         public virtual void MouseUp(short button, short shift, int x, int y) {
             // Button, shift and coordinates are passed through unchanged.
-            _DVideoPlayerEvents_MouseUpEvent e = new _DVideoPlayerEvents_MouseUpEvent(button, shift, x, y);
-            parent.RaiseOnMouseUpEvent(parent, e);
+            parent.RaiseOnMouseUpEvent(parent, new _DVideoPlayerEvents_MouseUpEvent(button, shift, x, y));
         }
     
         public virtual void MouseMove(short button, short shift, int x, int y) {
-            _DVideoPlayerEvents_MouseMoveEvent e = new _DVideoPlayerEvents_MouseMoveEvent(button, shift, x, y);
-            parent.RaiseOnMouseMoveEvent(parent, e);
+            parent.RaiseOnMouseMoveEvent(parent, new _DVideoPlayerEvents_MouseMoveEvent(button, shift, x, y));
         }
     
         public virtual void MouseDown(short button, short shift, int x, int y) {
-            _DVideoPlayerEvents_MouseDownEvent e = new _DVideoPlayerEvents_MouseDownEvent(button, shift, x, y);
-            parent.RaiseOnMouseDownEvent(parent, e);
+            parent.RaiseOnMouseDownEvent(parent, new _DVideoPlayerEvents_MouseDownEvent(button, shift, x, y));
         }
     
         public virtual void DblClick() {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnDblClick(parent, e);
+            parent.RaiseOnDblClick(parent, new System.EventArgs());
         }
     
         public virtual void Click() {
-            System.EventArgs e = new System.EventArgs();
-            parent.RaiseOnClickEvent(parent, e);
+            parent.RaiseOnClickEvent(parent, new System.EventArgs());
         }
     }
 
